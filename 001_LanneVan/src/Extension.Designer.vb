@@ -1,0 +1,12 @@
+Partial Class Extension
+
+    Private Sub InitializeComponent()
+        SuspendLayout()
+        ' 
+        ' Extension
+        ' 
+        ResumeLayout(False)
+
+    End Sub
+
+End Class
