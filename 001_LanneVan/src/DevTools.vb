@@ -74,7 +74,7 @@ Public Class DevTools
 
             ' Links, cookies and images arrive as "|"-joined strings. Split always yields at least
             ' one element, so an empty string adds one blank row.
-            Dim LINKS() As String = CurrentTab.CurrentLinks().Split("|"c)
+            Dim LINKS() As String = CurrentTab.CurrentLinks.Split("|"c)
             Dim COOKIES() As String = CurrentTab.CurrentCookies.Split("|"c)
             Dim IMAGES() As String = CurrentTab.CurrentImageLinks.Split("|"c)
             For i = 0 To LINKS.Count - 1

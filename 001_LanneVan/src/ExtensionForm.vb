@@ -1,4 +1,5 @@
 Imports System.Threading
+Imports LanneVan.TabShapes
 Public Class ExtensionForm
 #Region "Mid Tab Management"
     Public MyTabPage As NewTab
@@ -158,6 +159,10 @@ Public Class ExtensionForm
 #Region "New API Handlers"
     Public mainapi2 As Awesomium.Core.JSObject
     Public mainhandler As New Awesomium.Core.JavascriptMethodEventHandler(AddressOf MainJSHandler)
+    ' The tab's own handler serves these calls, acting on the tab the pop-up was opened from.
+    Public Sub MainJSHandler(ByVal sender As Object, ByVal e As Awesomium.Core.JavascriptMethodEventArgs)
+        MyTabPage.MainJSHandler(sender, e)
+    End Sub
     Public notiapi2 As Awesomium.Core.JSObject
     Public notihandler As New Awesomium.Core.JavascriptMethodEventHandler(AddressOf NotiAPIHandler)
     Public Sub NotiAPIHandler(ByVal sender As Object, ByVal e As Awesomium.Core.JavascriptMethodEventArgs)
@@ -300,6 +305,9 @@ Public Class ExtensionForm
     End Sub
     Public favapi2 As Awesomium.Core.JSObject
     Public favhandler As New Awesomium.Core.JavascriptMethodEventHandler(AddressOf FavAPIHandler)
+    Public Sub FavAPIHandler(ByVal sender As Object, ByVal e As Awesomium.Core.JavascriptMethodEventArgs)
+        MyTabPage.FavAPIHandler(sender, e)
+    End Sub
     Public devapi2 As Awesomium.Core.JSObject
     Public devhandler As New Awesomium.Core.JavascriptMethodEventHandler(AddressOf DevAPIHandler)
     Public Sub DevAPIHandler(ByVal sender As Object, ByVal e As Awesomium.Core.JavascriptMethodEventArgs)

@@ -253,6 +253,16 @@ Partial Public Class NewTab
         On Error Resume Next
         CType(mytab.ParentForm, MainForm).ExtensionForm.browser.ExecuteJavascript(js)
     End Sub
+    ' Shared versions of the two above for notification buttons; they reach the page through the
+    ' main window: its selected tab, or its extension pop-up.
+    Public Shared Sub sendtojs(js As String)
+        On Error Resume Next
+        CType(MainForm.GetMainformHook.TabControl1.SelectedTab.AttachedControl, NewTab).browser.ExecuteJavascript(js)
+    End Sub
+    Public Shared Sub sendtojs2(js As String)
+        On Error Resume Next
+        MainForm.GetMainformHook.ExtensionForm.browser.ExecuteJavascript(js)
+    End Sub
 
     Public Sub WindowAPIHandler(sender As Object, e As JavascriptMethodEventArgs)
         Select Case e.MethodName
@@ -272,7 +282,7 @@ Partial Public Class NewTab
                             browser.Source = New Uri("file:///" + Application.StartupPath + "\newtab\newtab.html")
 
                         Case "devtools"
-                            GetResources()
+                            GetResources(False)
                             Dim DevConsole As DevTools = Nothing
                             For Each frm As Form In Application.OpenForms
                                 If frm.Name = "DevTools" Then
@@ -363,7 +373,7 @@ Partial Public Class NewTab
                             extensionbox.Show()
                             extensionbox.BringToFront()
                         Case "dashboard"
-                            ABWindows.Open(ABWindows.ABWindow.DashboardManager)
+                            ABWindows.Open(ABWindows.ABWindow.DashboardManager, False)
                     End Select
                 End If
         End Select

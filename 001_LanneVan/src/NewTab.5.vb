@@ -4,7 +4,6 @@ Imports System.IO
 Partial Public Class NewTab
     Inherits System.Windows.Forms.UserControl
 
-    Public LastURL$
     Public dialogcount%
 
     Private Sub TextBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles urlbar.KeyUp
@@ -127,6 +126,21 @@ Partial Public Class NewTab
                 SuggestionGetter.RunWorkerAsync(urlbar.Text)
             End If
         End If
+    End Sub
+    ''' <summary>
+    ''' The "Download!" button for CodeLab, as in the Extensions window: the project page in a tab
+    ''' and codelab.exe into the downloads folder.
+    ''' </summary>
+    Public Sub OpenRelease()
+        mytab.AddTab("http://site.example/projects.html#codelab", True)
+        ABWindows.Open(ABWindows.ABWindow.Downloads, False)
+        Dim x As New DownloadThread("http://site.example/files/codelab.exe", AppSettings.DownloadsPath & "\codelab.exe")
+    End Sub
+    ''' <summary>
+    ''' Opens the Settings window (without blocking), under the window that the caller opens next.
+    ''' </summary>
+    Public Sub OpenAppSettings()
+        ABWindows.Open(ABWindows.ABWindow.Settings, False)
     End Sub
 
     Private Sub ExtensionLauncher_Click(sender As Object, e As EventArgs) Handles ExtensionLauncher.Click
@@ -425,7 +439,7 @@ Partial Public Class NewTab
     Private Sub browser_LoadingFrameComplete(sender As Object, e As Awesomium.Core.FrameEventArgs) Handles browser.LoadingFrameComplete
         If AppSettings.wotblocklist.Contains(browser.Source.Host) Then
             Dim siteadd As String = ""
-            For Each site In AppSettings.wotblocklist
+            For Each site As String In AppSettings.wotblocklist
                 If site.Contains(browser.Source.Host) Then
                     siteadd = site
                 End If

@@ -186,6 +186,12 @@ Partial Public Class NewTab
                 Exit Select
         End Select
     End Sub
+    ''' <summary>
+    ''' The error page of melvatra://error (NewTab.5.vb) with msg as its text; msg may hold HTML.
+    ''' </summary>
+    Public Shared Function CreateErrorPage(msg As String) As String
+        Return "<!DOCTYPE html> <html> <head><title>Error!</title></head> <body name=" & Chr(34) & "MelvaTra Error" & Chr(34) & " bgcolor=" & Chr(34) & "lightgray" & Chr(34) & "><center style=" & Chr(34) & "position: relative;top: 50%;transform:translateY(-50%);" & Chr(34) & "> <h1 style=" & Chr(34) & "font-family:'segoe ui';font-size:150%" & Chr(34) & ">Well, this ain't good.!</h1><br><br><h2 style=" & Chr(34) & "font-family:'segoe ui';font-size:120%" & Chr(34) & ">" & msg & "<br><br><a href=" & Chr(34) & "https://www.google.com/" & Chr(34) & ">Go to Google!</a><br><a href=" & Chr(34) & "file:///" & Application.StartupPath & "\newtab\newtab.html" & Chr(34) & ">Or to the MelvaTra homepage!</a></h2> </center></body> </html>"
+    End Function
 
     Private Sub browser_ResponsiveChanged(sender As Object, e As ResponsiveChangedEventArgs) Handles browser.ResponsiveChanged
         ' Stops the page and waits 100 ms on the UI thread before notifying and reloading with
@@ -449,6 +455,9 @@ Partial Public Class NewTab
     End Sub
     Private Sub urlbar_LostFocus(sender As Object, e As System.EventArgs) Handles urlbar.LostFocus
         AutoCompleteLB.Visible = False
+    End Sub
+    Private Sub urlbar_Enter(sender As Object, e As System.EventArgs) Handles urlbar.Enter
+        urlbar.SelectAll()
     End Sub
 
     Private Sub ShareThisPageToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ShareThisPageToolStripMenuItem.Click

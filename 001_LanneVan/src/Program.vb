@@ -97,7 +97,7 @@ Module Program
         AddHandler Awesomium.Core.WebCore.Initialized, AddressOf OnWebCoreInit
         WebCoreInit()
 
-        Application.Run(New MainForm)
+        Application.Run(MainForm)
         'If SOmething Happens
         Try
             Dim awesoms() As Process = Process.GetProcessesByName("awesomium_process")
@@ -169,7 +169,7 @@ Module Program
         If e.IsTerminating Then
             Restart()
         Else
-            MessageBox.Show("Oh no! An error occured!" & vbCrLf & vbCrLf & CType(e.ExceptionObject, Exception).ToString(), "Error Reporter")
+            System.Windows.Forms.MessageBox.Show("Oh no! An error occured!" & vbCrLf & vbCrLf & CType(e.ExceptionObject, Exception).ToString(), "Error Reporter")
         End If
     End Sub
 
@@ -187,7 +187,7 @@ Module Program
             WriteMessage(e.Exception.ToString(), AppSettings.EmailAddress, AppSettings.EmailPassword)
         End If
 
-        If MessageBox.Show("Oh no! An error occured! Would you like to restart? " & vbCrLf & vbCrLf & e.Exception.ToString(), "Error Reporter", MessageBoxButtons.YesNo, MessageBoxIcon.Hand) = DialogResult.Yes Then
+        If System.Windows.Forms.MessageBox.Show("Oh no! An error occured! Would you like to restart? " & vbCrLf & vbCrLf & e.Exception.ToString(), "Error Reporter", MessageBoxButtons.YesNo, MessageBoxIcon.Hand) = DialogResult.Yes Then
             Restart()
         Else
             ExitApp()

@@ -70,4 +70,19 @@ Public Class Screenshot
             Me.Invalidate()
         End If
     End Sub
+
+    ''' <summary>
+    ''' Draws the selection from the press point to the pointer, in client coordinates, and keeps
+    ''' it in lastrectangle for TakeScreenshot. Pink is the TransparencyKey, so the selection shows
+    ''' the screen unshaded.
+    ''' </summary>
+    Private Sub Screenshot_Paint(ByVal sender As Object, ByVal e As PaintEventArgs)
+        If ismousedown Then
+            Dim start As Point = PointToClient(mousestart)
+            lastrectangle = New Rectangle(Math.Min(start.X, mousecurrent.X), Math.Min(start.Y, mousecurrent.Y), Math.Abs(mousecurrent.X - start.X), Math.Abs(mousecurrent.Y - start.Y))
+            e.Graphics.FillRectangle(Brushes.Pink, lastrectangle)
+            ' The frame lies just outside the selection, so the capture does not include it.
+            e.Graphics.DrawRectangle(Pens.White, lastrectangle.X - 1, lastrectangle.Y - 1, lastrectangle.Width + 1, lastrectangle.Height + 1)
+        End If
+    End Sub
 End Class

@@ -3,6 +3,7 @@ Imports System.Net.Mail
 Imports System.Threading
 Imports Awesomium.Core
 Imports Awesomium.Windows.Forms
+Imports LanneVan.MessageBox
 
 ''' <summary>
 ''' Share form for the current page. It sends the link by email through the user's provider,

@@ -39,7 +39,7 @@ Partial Public Class NewTab
 #Region "Favorites"
 
 
-    Private Sub fav_Click()
+    Private Sub fav_Click() Handles fav.Click
         AddFav(browser.Source.ToString)
     End Sub
 

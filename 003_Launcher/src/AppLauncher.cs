@@ -85,7 +85,7 @@ namespace Launcher
                 {
                     // The substring starts at the last backslash, so the name passed on keeps its
                     // leading separator; for example, "...\apps\Weather" gives "\Weather".
-                    AppIcon appIcon = new AppIcon(text.Substring(text.LastIndexOf("\\")));
+                    AppIcon appIcon = new AppIcon("\\" + Path.GetFileName(text));
                     appIcon.Font = new Font("segoe ui", 10f);
                     this.FlowLayoutPanel1.Controls.Add(appIcon);
                 }
@@ -274,7 +274,7 @@ namespace Launcher
                     {
                         // The app folder name comes from the zip file name; for example,
                         // "C:\Downloads\Weather.zip" gives "Weather".
-                        string text = openFileDialog.FileName.Substring(openFileDialog.FileName.LastIndexOf("\\") + 1).Replace(".zip", "");
+                        string text = Path.GetFileName(openFileDialog.FileName).Replace(".zip", "");
                         if (!Directory.Exists(this.SettingsPath + "\\apps\\" + text))
                         {
                             Directory.CreateDirectory(this.SettingsPath + "\\apps\\" + text);
