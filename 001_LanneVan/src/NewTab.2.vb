@@ -24,6 +24,7 @@ Partial Public Class NewTab
         End If
         MemorySize = mem
         ' Add any initialization after the InitializeComponent() call.
+        InitializeFields()
 
     End Sub
 
@@ -34,7 +35,27 @@ Partial Public Class NewTab
         mytabitem = tp
         MemorySize = mem
         ' Add any initialization after the InitializeComponent() call.
+        InitializeFields()
 
+    End Sub
+
+    ' The fields the handlers, the autocomplete and the loading animation read.
+    Private Sub InitializeFields()
+        FaviconMap = New Dictionary(Of String, Image)
+        ExtensionsList = New List(Of Extension)
+        ExtensionStorage = New Dictionary(Of String, Dictionary(Of String, String))
+        mainhandler = New JavascriptMethodEventHandler(AddressOf MainJSHandler)
+        histhandler = New JavascriptMethodEventHandler(AddressOf HistAPIHandler)
+        favhandler = New JavascriptMethodEventHandler(AddressOf FavAPIHandler)
+        devhandler = New JavascriptMethodEventHandler(AddressOf DevAPIHandler)
+        tshandler = New JavascriptMethodEventHandler(AddressOf TSAPIHandler)
+        extensionhandler = New JavascriptMethodEventHandler(AddressOf ExtensionAPIHandler)
+        windowhandler = New JavascriptMethodEventHandler(AddressOf WindowAPIHandler)
+        notihandler = New JavascriptMethodEventHandler(AddressOf NotiAPIHandler)
+        histitems = New List(Of String) : dbitems = New List(Of String) : favitems = New List(Of String) : shist = New List(Of String)
+        searches = New List(Of ACItem) : histacs = New List(Of ACItem) : favacs = New List(Of ACItem) : dbacs = New List(Of ACItem)
+        _loadingicons = {My.Resources._1, My.Resources._2, My.Resources._3, My.Resources._4, My.Resources._5, My.Resources._6, My.Resources._7, My.Resources._8, My.Resources._9, My.Resources._10, My.Resources._11, My.Resources._12, My.Resources._13, My.Resources._14, My.Resources._15, My.Resources._16, My.Resources._17, My.Resources._18}
+        _findingicons = {My.Resources._1, My.Resources._2, My.Resources._3, My.Resources._4, My.Resources._5, My.Resources._6, My.Resources._7, My.Resources._8, My.Resources._9, My.Resources._10, My.Resources._11, My.Resources._12, My.Resources._13, My.Resources._14, My.Resources._15, My.Resources._16, My.Resources._17, My.Resources._18}
     End Sub
 
     Private Sub NewTab_Disposed(sender As Object, e As System.EventArgs) Handles Me.Disposed
@@ -88,21 +109,6 @@ Partial Public Class NewTab
     End Sub
 
     Private Sub NewTab_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        FaviconMap = New Dictionary(Of String, Image)
-        ExtensionsList = New List(Of Extension)
-        ExtensionStorage = New Dictionary(Of String, Dictionary(Of String, String))
-        mainhandler = New JavascriptMethodEventHandler(AddressOf MainJSHandler)
-        histhandler = New JavascriptMethodEventHandler(AddressOf HistAPIHandler)
-        favhandler = New JavascriptMethodEventHandler(AddressOf FavAPIHandler)
-        devhandler = New JavascriptMethodEventHandler(AddressOf DevAPIHandler)
-        tshandler = New JavascriptMethodEventHandler(AddressOf TSAPIHandler)
-        extensionhandler = New JavascriptMethodEventHandler(AddressOf ExtensionAPIHandler)
-        windowhandler = New JavascriptMethodEventHandler(AddressOf WindowAPIHandler)
-        notihandler = New JavascriptMethodEventHandler(AddressOf NotiAPIHandler)
-        histitems = New List(Of String) : dbitems = New List(Of String) : favitems = New List(Of String) : shist = New List(Of String)
-        searches = New List(Of ACItem) : histacs = New List(Of ACItem) : favacs = New List(Of ACItem) : dbacs = New List(Of ACItem)
-        _loadingicons = {My.Resources._1, My.Resources._2, My.Resources._3, My.Resources._4, My.Resources._5, My.Resources._6, My.Resources._7, My.Resources._8, My.Resources._9, My.Resources._10, My.Resources._11, My.Resources._12, My.Resources._13, My.Resources._14, My.Resources._15, My.Resources._16, My.Resources._17, My.Resources._18}
-        _findingicons = {My.Resources._1, My.Resources._2, My.Resources._3, My.Resources._4, My.Resources._5, My.Resources._6, My.Resources._7, My.Resources._8, My.Resources._9, My.Resources._10, My.Resources._11, My.Resources._12, My.Resources._13, My.Resources._14, My.Resources._15, My.Resources._16, My.Resources._17, My.Resources._18}
         ' The data path is set before browser.Source below starts the first navigation.
         MainSession.DataPath = AppSettings.AddonBasePath & "\data"
         AllFavContext.Renderer = New ABRenderer

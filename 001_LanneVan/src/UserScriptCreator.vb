@@ -40,7 +40,9 @@ Public Class UserScriptCreator
             ' Extension.vb reads info.txt as: name, description, icon file, type. A type line
             ' without "popup" or "js" makes it a UserScript, which runs bg-script.js on each page.
             File.WriteAllText(folder & "\info.txt", NameText.Text & Environment.NewLine & descriptiontext.Text.Replace(Environment.NewLine, " ") & Environment.NewLine & "image.png" & Environment.NewLine & "userscript")
-            My.Resources.code.Save(folder & "\image.png", System.Drawing.Imaging.ImageFormat.Png)
+            Using fs As FileStream = File.Create(folder & "\image.png")
+                My.Resources.code.Save(fs, System.Drawing.Imaging.ImageFormat.Png)
+            End Using
             File.Copy(mypath, folder & "\bg-script.js", True)
             File.WriteAllText(folder & "\visible.txt", "show")
             For Each t As Tab In myfrm.TabControl1.Tabs

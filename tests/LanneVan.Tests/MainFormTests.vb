@@ -4,8 +4,11 @@ Imports LanneVan
 
 Public Class MainFormTests
     ' Starts the browser window as Program does, with these command-line arguments
-    ' (My.Application.CommandLineArgs, which MainForm reads at start).
+    ' (My.Application.CommandLineArgs, which MainForm reads at start), no session to restore and
+    ' no first-run wizard.
     Private Shared Function StartWith(ParamArray args As String()) As MainForm
+        Directory.CreateDirectory(AppSettings.SettingsPath)
+        File.WriteAllText(AppSettings.SettingsPath & "general2.ini", "restore=False|firsttime=False")
         Dim app = GetType(MainForm).Assembly.GetType("LanneVan.My.MyProject").GetProperty("Application", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
         app.GetType().GetProperty("InternalCommandLine", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(app, New ReadOnlyCollection(Of String)(args))
         Dim f As New MainForm
