@@ -73,7 +73,7 @@ Public Class ACItem
         ' runs. The page does not change and the dropdown stays.
         If nextt.StartsWith("EXT:") Then
             Dim any As Boolean = False
-            For Each ex As Extension In mynt.ExtensionsPanel.Controls
+            For Each ex As Extension In mynt.ExtensionsList
                 If ex.mypath.Contains(nextt.Replace("EXT:", "")) = True Then
                     ex.Run()
                     mynt.urlbar.Text = mynt.browser.Source.ToString

@@ -35,7 +35,7 @@ Public Class Extensions
                 For m = 0 To Dirs.Count - 1 Step 1
                     ' The folder name becomes the extension name, e.g. "...\extensions\foo" gives
                     ' "foo".
-                    st = Dirs(m).Substring(Dirs(m).LastIndexOf("\") + 1)
+                    st = IO.Path.GetFileName(Dirs(m))
                     ext = New Extension(st, t)
                     ' The third argument is the enabled state, the inverse of IsHidden.
                     Dim exp As New ExtensionManagerPanel(st, Me, Not ext.IsHidden)

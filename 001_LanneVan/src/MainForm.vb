@@ -65,15 +65,15 @@ Public Class MainForm
     Private Sub MainForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         AppSettings.Load()
         GetThemes()
-        rs = New Resizer
-        rs.Owner = Me
+        rs = New Resizer With {.StartPosition = FormStartPosition.Manual, .Owner = Me}
         backform = New Form With {.FormBorderStyle = FormBorderStyle.None, .BackColor = Color.Black, .Opacity = 0.5, .ShowInTaskbar = False, .StartPosition = FormStartPosition.Manual}
         ExtensionForm = New LanneVan.ExtensionForm
-        MyMenu = New LanneVan.Menu
+        MyMenu = New LanneVan.Menu With {.StartPosition = FormStartPosition.Manual}
         If AppSettings.RestoreSession Then
             TabControl1.RestoreSession()
         Else
             TabControl1.AddTab(AppSettings.HomePage, True)
+            ' RestoreSession queues the update check itself.
             ThreadPool.QueueUserWorkItem(AddressOf CheckForUpdates)
         End If
         ' Each command-line argument is a URL (app shortcuts pass one).
@@ -82,6 +82,7 @@ Public Class MainForm
         Next
         ' A later start sends its arguments here, one message per URL (Program.Main).
         Pipe.Listen(Program._pipename)
+        ' The wizard shows once; the closing save keeps FirstTime off.
         If AppSettings.FirstTime Then
             AppSettings.FirstTime = False
             Dim w As New Welcome
@@ -166,10 +167,10 @@ Public Class MainForm
         rs.BringToFront()
     End Sub
 
-    ''' <summary>screenPoint is the tab's left edge under the toolbar; the menu opens flush right.</summary>
+    ''' <summary>screenPoint is under the menu button, at the tab's left edge.</summary>
     Public Sub ShowMenu(ByVal tab As NewTab, ByVal screenPoint As Point)
         MyMenu.CurrentTab = tab
-        MyMenu.Location = New Point(screenPoint.X + tab.Width - MyMenu.Width, screenPoint.Y)
+        MyMenu.Location = screenPoint
         MyMenu.Show()
         MyMenu.Activate()
     End Sub

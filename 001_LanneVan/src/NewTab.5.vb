@@ -18,7 +18,7 @@ Partial Public Class NewTab
             Dim searchterms As String = urlbar.Text
             If searchterms.StartsWith("EXT:") Then ' Extension Launching
                 Dim LaunchedExtension As Boolean = False
-                For Each ctrl As Object In ExtensionsPanel.Controls
+                For Each ctrl As Object In ExtensionsList
                     If DirectCast(ctrl, Extension).mypath.Contains(searchterms.Replace("EXT:", "")) Then
                         DirectCast(ctrl, Extension).Run()
                         urlbar.Text = browser.Source.ToString

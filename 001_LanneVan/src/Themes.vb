@@ -99,7 +99,7 @@ Public Class Themes
                         .Margin = New Padding(60, 10, 10, 10)
                         .Visible = False
                         ' The folder name is the theme key, e.g. "...\themes\ocean" gives "ocean".
-                        .ThemeName = c.Substring(c.LastIndexOf("\") + 1)
+                        .ThemeName = IO.Path.GetFileName(c)
 
                         FlowLayoutPanel1.Controls.Add(item)
                         .Visible = True
@@ -107,7 +107,7 @@ Public Class Themes
 
                     End With
                 Else
-                    If c.Substring(c.LastIndexOf("\") + 1).ToLower = AppSettings.ThemePath.ToLower Then
+                    If IO.Path.GetFileName(c).ToLower = AppSettings.ThemePath.ToLower Then
                         AppSettings.ThemePath = "default"
                         Dim bmp As Bitmap = My.Resources.melvatrabg
                         bmp.Save(Application.StartupPath & "\newtab\images\melvatrabg.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)

@@ -265,7 +265,7 @@ Partial Public Class NewTab
             For i = 0 To extensionfolders.Length - 1
 
                 Dim thisfolder = extensionfolders(i)
-                thisfolder = thisfolder.Substring(thisfolder.LastIndexOf("\") + 1)
+                thisfolder = IO.Path.GetFileName(thisfolder)
                 Dim tmp As New Extension(thisfolder, nt)
                 If Not tmp.IsHidden Then
                     If tmp.ExtensionType = Extension.ExtType.UserScript Then

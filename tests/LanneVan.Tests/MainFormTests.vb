@@ -2,6 +2,7 @@ Imports System.Collections.ObjectModel
 Imports System.Reflection
 Imports LanneVan
 
+<Collection("MelvaTra_Config")>
 Public Class MainFormTests
     ' Starts the browser window as Program does, with these command-line arguments
     ' (My.Application.CommandLineArgs, which MainForm reads at start), no session to restore and
@@ -13,7 +14,6 @@ Public Class MainFormTests
         app.GetType().GetProperty("InternalCommandLine", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(app, New ReadOnlyCollection(Of String)(args))
         Dim f As New MainForm
         f.Show()
-        Application.DoEvents()
         Return f
     End Function
 
@@ -61,7 +61,6 @@ Public Class MainFormTests
         WithSettingsFolder(Sub()
                                Dim f = StartWith()
                                f.TabControl1.AddTab("http://closing.test/", True)
-                               Application.DoEvents()
                                File.WriteAllText(AppSettings.SettingsPath & "session.ini", "")
                                f.Close()
                                Assert.Contains("http://closing.test/", File.ReadAllLines(AppSettings.SettingsPath & "session.ini"))

@@ -9,13 +9,14 @@ Imports LanneVan
 <Collection("MelvaTra_Config")>
 Public Class TabWindowsTests
 
-    ' Starts the browser window as Program does, without command-line URLs.
+    ' Starts the browser window as Program does, without command-line URLs, session or first-run wizard.
     Private Shared Function StartBrowser() As MainForm
+        Directory.CreateDirectory(AppSettings.SettingsPath)
+        File.WriteAllText(AppSettings.SettingsPath & "general2.ini", "restore=False|firsttime=False")
         Dim app = GetType(MainForm).Assembly.GetType("LanneVan.My.MyProject").GetProperty("Application", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
         app.GetType().GetProperty("InternalCommandLine", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(app, New ReadOnlyCollection(Of String)(New String() {}))
         Dim f As New MainForm
         f.Show()
-        Application.DoEvents()
         Return f
     End Function
 
@@ -24,8 +25,10 @@ Public Class TabWindowsTests
         Dim root As String = AppSettings.AddonBasePath
         Dim existed As Boolean = Directory.Exists(root)
         Dim files As New Dictionary(Of String, Byte())
+        Dim dirs As New List(Of String)
         If existed Then
             For Each f In Directory.GetFiles(root) : files(f) = File.ReadAllBytes(f) : Next
+            dirs.AddRange(Directory.GetDirectories(root))
         End If
         Try
             test()
@@ -35,6 +38,9 @@ Public Class TabWindowsTests
             Else
                 For Each f In Directory.GetFiles(root)
                     If Not files.ContainsKey(f) Then File.Delete(f)
+                Next
+                For Each d In Directory.GetDirectories(root)
+                    If Not dirs.Contains(d) Then Directory.Delete(d, True)
                 Next
                 For Each kv In files : File.WriteAllBytes(kv.Key, kv.Value) : Next
             End If
@@ -66,7 +72,6 @@ Public Class TabWindowsTests
                                    Dim item As New RecentTabItem("News | Today|http://closed.test/page")
                                    Assert.Equal("News | Today", item.Text)
                                    item.PerformClick()
-                                   Application.DoEvents()
                                    Assert.Equal("http://closed.test/page", CType(f.TabControl1.SelectedTab.AttachedControl, NewTab).browser.Source.ToString)
                                Finally
                                    f.Close()
@@ -129,7 +134,6 @@ Public Class TabWindowsTests
                                AppSettings.Passwords.Clear()
                                Try
                                    f.TabControl1.AddTab("http://login.test/", True)
-                                   Application.DoEvents()
                                    Dim page = CType(f.TabControl1.SelectedTab.AttachedControl, NewTab)
                                    ' The key button shows once the page reports a password field.
                                    Find(Of Control)(page, "passwords").Visible = True
