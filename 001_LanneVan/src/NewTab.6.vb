@@ -280,7 +280,7 @@ Partial Public Class NewTab
             ' Each tick restarts noticenter.exe from the startup folder if no process has that
             ' name. Failures are ignored.
             If Process.GetProcessesByName("noticenter").Length <= 0 Then
-                Process.Start(IO.Path.Combine(Application.StartupPath, "noticenter.exe"))
+                Process.Start(Application.StartupPath & "\noticenter.exe")
             End If
         Catch ex As Exception
 

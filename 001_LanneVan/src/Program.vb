@@ -37,7 +37,7 @@ Module Program
 
         Try
             If Process.GetProcessesByName("noticenter").Length <= 0 Then
-                Process.Start(IO.Path.Combine(Application.StartupPath, "noticenter.exe"))
+                Process.Start(Application.StartupPath + "\noticenter.exe")
             End If
         Catch ex As Exception
 

@@ -67,7 +67,8 @@ Namespace AnimatorNS
                         Return
                     End If
                     timer.Dispose()
-                    If Not control.IsDisposed Then control.Region = Nothing
+                    ' Mono keeps the last clip when Region goes back to Nothing, so the end region covers any size.
+                    If Not control.IsDisposed Then control.Region = New Region(New Rectangle(0, 0, Short.MaxValue, Short.MaxValue))
                     RaiseEvent AnimationCompleted(Me, New AnimationCompletedEventArg())
                 End Sub
             timer.Start()

@@ -1,7 +1,7 @@
 ' Stand-in for Awesomium, a Chromium-based renderer for .NET that no package registry serves.
 ' It has no HTML or JavaScript engine. WebControl keeps the documents it is given in its own
-' back/forward history, raises the page events at once on the calling thread and paints the
-' address and title plainly.
+' back/forward history, raises the page events from the message loop, as a renderer does, and
+' paints the address and title plainly.
 Imports System.ComponentModel
 Imports System.Diagnostics
 Imports System.IO
@@ -12,7 +12,8 @@ Namespace Awesomium.Windows.Forms
     ''' <summary>
     ''' The control goes live when its handle is created. A document set before then (for example by
     ''' a designer) is kept and loaded from the message loop right after, unless another one is set
-    ''' first. Once live, setting Source or LoadHTML loads at once.
+    ''' first. Once live, a document set is loaded from the message loop; of several set before then,
+    ''' the last one loads.
     ''' </summary>
     Public Class WebControl
         Inherits Control
@@ -21,7 +22,7 @@ Namespace Awesomium.Windows.Forms
         ' Each entry is an address and the HTML given for it (Nothing when it came from Source).
         Private ReadOnly _history As New List(Of Tuple(Of Uri, String))
         Private _index As Integer = -1
-        Private _pending As Tuple(Of Uri, String)
+        Private _pending As Tuple(Of Uri, String, Boolean)
         Private _source As Uri
         Private _title As String = ""
         Private _isLive, _isLoading, _isDocumentReady As Boolean
@@ -193,7 +194,10 @@ Namespace Awesomium.Windows.Forms
         End Sub
 
         Private Sub OpenPending()
-            If _pending IsNot Nothing Then Open(_pending.Item1, _pending.Item2, True)
+            If _pending Is Nothing Then Return
+            Dim p = _pending
+            _pending = Nothing
+            LoadNow(p.Item1, p.Item2, p.Item3)
         End Sub
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
@@ -209,11 +213,11 @@ Namespace Awesomium.Windows.Forms
             ' Under Mono a "file:///" & "/some/dir" address keeps the local form "file:///some/dir".
             If address.IsFile AndAlso address.Host <> "" AndAlso Path.DirectorySeparatorChar = "/"c Then address = New Uri("file://" & StandInPage.LocalPath(address))
             _source = address
-            If Not _isLive Then
-                _pending = Tuple.Create(address, html)
-                Return
-            End If
-            _pending = Nothing
+            _pending = Tuple.Create(address, html, record)
+            If _isLive Then BeginInvoke(New MethodInvoker(AddressOf OpenPending))
+        End Sub
+
+        Private Sub LoadNow(address As Uri, html As String, record As Boolean)
             Dim file As String = StandInPage.LocalPath(address)
             If html Is Nothing AndAlso file IsNot Nothing AndAlso Not (IO.File.Exists(file) OrElse Directory.Exists(file)) Then
                 _isLoading = False

@@ -15,6 +15,7 @@ Public Class NewTabTests
         Dim app = GetType(MainForm).Assembly.GetType("LanneVan.My.MyProject").GetProperty("Application", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
         app.GetType().GetProperty("InternalCommandLine", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(app, New ReadOnlyCollection(Of String)(New String() {}))
         ' A saved session would be reopened first; the test starts from none.
+        AppSettings.Session.Clear()
         If Directory.Exists(AppSettings.AddonBasePath) Then File.WriteAllText(AppSettings.SettingsPath & "session.ini", "")
         Dim f As New MainForm
         f.Show()
