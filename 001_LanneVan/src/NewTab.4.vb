@@ -191,9 +191,9 @@ Partial Public Class NewTab
                 End Try
             Case "getall"
                 Dim toget As String = ""
-                For i As Integer = 0 To ExtensionsPanel.Controls.Count - 1
-                    toget += CType(ExtensionsPanel.Controls(i), Extension).Name.Replace("|", "")
-                    If i <> ExtensionsPanel.Controls.Count - 1 Then
+                For i As Integer = 0 To ExtensionsList.Count - 1
+                    toget += CType(ExtensionsList(i), Extension).Name.Replace("|", "")
+                    If i <> ExtensionsList.Count - 1 Then
                         toget += "|"
                     End If
                 Next

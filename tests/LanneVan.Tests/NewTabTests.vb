@@ -23,9 +23,22 @@ Public Class NewTabTests
         AppSettings.SearchEngine = "Google"
         AppSettings.HistoryOn = True
         f.TabControl1.AddTab(url, True)
-        Application.DoEvents()
+        ' Each tab selects itself when its opening slide ends; the test goes on once all have.
+        Dim sw = Diagnostics.Stopwatch.StartNew()
+        Do
+            Application.DoEvents()
+        Loop While f.TabControl1.Tabs.Any(Function(t) t.isAnimating) AndAlso sw.ElapsedMilliseconds < 5000
         Return f
     End Function
+
+    ' Closes the window. Pages of tabs in the background are not on it, so they (and their
+    ' loading-animation timers) are disposed here, with the first-run wizard it leaves open.
+    Private Shared Sub CloseBrowser(f As MainForm)
+        Dim pages = f.TabControl1.Tabs.Select(Function(t) t.AttachedControl).ToList()
+        f.Close()
+        For Each c In pages : c.Dispose() : Next
+        If Application.OpenForms("Welcome") IsNot Nothing Then Application.OpenForms("Welcome").Close()
+    End Sub
 
     Private Shared Function Page(f As MainForm) As NewTab
         Return CType(f.TabControl1.SelectedTab.AttachedControl, NewTab)
@@ -68,7 +81,11 @@ Public Class NewTabTests
         bar.Focus()
         bar.Text = text
         GetType(Control).GetMethod("OnKeyUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(bar, {New KeyEventArgs(key)})
-        Application.DoEvents()
+        ' The page loads from the message loop.
+        Dim sw = Diagnostics.Stopwatch.StartNew()
+        Do
+            Application.DoEvents()
+        Loop While sw.ElapsedMilliseconds < 200
     End Sub
 
     ' Once a visible form matching isIt shows, act answers it.
@@ -103,7 +120,7 @@ Public Class NewTabTests
                                    TypeInBar(Page(f), typed, Keys.Enter)
                                    Assert.EndsWith(expectedEnd, Page(f).browser.Source.AbsoluteUri)
                                Finally
-                                   f.Close()
+                                   CloseBrowser(f)
                                End Try
                            End Sub)
     End Sub
@@ -118,8 +135,12 @@ Public Class NewTabTests
                                    TypeInBar(Page(f), "EXT:Offext", Keys.Enter)
                                    Assert.Contains("You must enable the extension first!", NotificationTexts(f))
                                    Assert.Equal("http://start.test/", Page(f).browser.Source.ToString)
+                                   ' Nor is it among the enabled extensions a page script asks for.
+                                   Page(f).InitializeExtension()
+                                   Assert.DoesNotContain("Offext", Page(f).extensionapi1.Invoke("getall").ToString.Split("|"c))
                                Finally
-                                   f.Close()
+                                   CloseBrowser(f)
+                                   Directory.Delete(AppSettings.AddonBasePath & "\extensions\Offext", True)
                                End Try
                            End Sub)
     End Sub
@@ -145,7 +166,7 @@ Public Class NewTabTests
                                Finally
                                    AppSettings.History.Clear()
                                    AppSettings.Favorites.Clear()
-                                   f.Close()
+                                   CloseBrowser(f)
                                End Try
                            End Sub)
     End Sub
@@ -172,7 +193,7 @@ Public Class NewTabTests
                                    Assert.Empty(AppSettings.Favorites)
                                Finally
                                    AppSettings.Favorites.Clear()
-                                   f.Close()
+                                   CloseBrowser(f)
                                End Try
                            End Sub)
     End Sub
@@ -192,7 +213,7 @@ Public Class NewTabTests
                                    Assert.Equal("Old 197@http://old.test/197", AppSettings.History(198))
                                Finally
                                    AppSettings.History.Clear()
-                                   f.Close()
+                                   CloseBrowser(f)
                                End Try
                            End Sub)
     End Sub
@@ -225,7 +246,7 @@ Public Class NewTabTests
                                Finally
                                    AppSettings.History.Clear()
                                    AppSettings.Favorites.Clear()
-                                   f.Close()
+                                   CloseBrowser(f)
                                End Try
                            End Sub)
     End Sub
