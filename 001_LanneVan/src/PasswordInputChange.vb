@@ -1,27 +1,13 @@
 ''' <summary>
-''' The change-login dialog of a PasswordItem row: the new user name and password for its host.
-''' OK and Enter give OK; Cancel and Escape give Cancel.
+''' The change-login dialog of a PasswordItem row: the save-login dialog with its own heading,
+''' giving the new user name and password for the row's host.
 ''' </summary>
 Public Class PasswordInputChange
-    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        Me.DialogResult = Windows.Forms.DialogResult.OK
-        Me.Close()
+    Inherits PasswordInput
+
+    Public Sub New()
+        MyBase.New()
+        Label1.Text = "Change login info:"
+        Name = "PasswordInputChange"
     End Sub
-    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
-        Me.DialogResult = Windows.Forms.DialogResult.Cancel
-        Me.Close()
-    End Sub
-    ''' <summary>
-    ''' Still readable after the dialog closes, until the form is disposed.
-    ''' </summary>
-    Public ReadOnly Property UserName() As String
-        Get
-            Return uname.Text
-        End Get
-    End Property
-    Public ReadOnly Property Password() As String
-        Get
-            Return pword.Text
-        End Get
-    End Property
 End Class

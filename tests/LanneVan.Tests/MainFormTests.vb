@@ -4,46 +4,6 @@ Imports LanneVan
 
 <Collection("MelvaTra_Config")>
 Public Class MainFormTests
-    ' Starts the browser window as Program does, with these command-line arguments
-    ' (My.Application.CommandLineArgs, which MainForm reads at start), no session to restore and
-    ' no first-run wizard.
-    Private Shared Function StartWith(ParamArray args As String()) As MainForm
-        Directory.CreateDirectory(AppSettings.SettingsPath)
-        File.WriteAllText(AppSettings.SettingsPath & "general2.ini", "restore=False|firsttime=False")
-        Dim app = GetType(MainForm).Assembly.GetType("LanneVan.My.MyProject").GetProperty("Application", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        app.GetType().GetProperty("InternalCommandLine", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(app, New ReadOnlyCollection(Of String)(args))
-        Dim f As New MainForm
-        f.Show()
-        Return f
-    End Function
-
-    ' Runs a test; the settings folder is left as it was found.
-    Private Shared Sub WithSettingsFolder(test As Action)
-        Dim root As String = AppSettings.AddonBasePath
-        Dim existed As Boolean = Directory.Exists(root)
-        Dim files As New Dictionary(Of String, Byte())
-        Dim dirs As New List(Of String)
-        If existed Then
-            For Each f In Directory.GetFiles(root) : files(f) = File.ReadAllBytes(f) : Next
-            dirs.AddRange(Directory.GetDirectories(root))
-        End If
-        Try
-            test()
-        Finally
-            If Not existed Then
-                If Directory.Exists(root) Then Directory.Delete(root, True)
-            Else
-                For Each f In Directory.GetFiles(root)
-                    If Not files.ContainsKey(f) Then File.Delete(f)
-                Next
-                For Each d In Directory.GetDirectories(root)
-                    If Not dirs.Contains(d) Then Directory.Delete(d, True)
-                Next
-                For Each kv In files : File.WriteAllBytes(kv.Key, kv.Value) : Next
-            End If
-        End Try
-    End Sub
-
     <Fact>
     Public Sub StartWithUrlArgumentOpensItInATab()
         WithSettingsFolder(Sub()

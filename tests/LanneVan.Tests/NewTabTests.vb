@@ -12,8 +12,7 @@ Public Class NewTabTests
 
     ' Starts the browser window as Program does, without command-line URLs, and opens url in a tab.
     Private Shared Function StartBrowser(url As String) As MainForm
-        Dim app = GetType(MainForm).Assembly.GetType("LanneVan.My.MyProject").GetProperty("Application", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        app.GetType().GetProperty("InternalCommandLine", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(app, New ReadOnlyCollection(Of String)(New String() {}))
+        SetCommandLine({})
         ' A saved session would be reopened first; the test starts from none.
         AppSettings.Session.Clear()
         If Directory.Exists(AppSettings.AddonBasePath) Then File.WriteAllText(AppSettings.SettingsPath & "session.ini", "")
@@ -23,11 +22,7 @@ Public Class NewTabTests
         AppSettings.SearchEngine = "Google"
         AppSettings.HistoryOn = True
         f.TabControl1.AddTab(url, True)
-        ' Each tab selects itself when its opening slide ends; the test goes on once all have.
-        Dim sw = Diagnostics.Stopwatch.StartNew()
-        Do
-            Application.DoEvents()
-        Loop While f.TabControl1.Tabs.Any(Function(t) t.isAnimating) AndAlso sw.ElapsedMilliseconds < 5000
+        WaitForTabs(f)
         Return f
     End Function
 
@@ -44,37 +39,6 @@ Public Class NewTabTests
         Return CType(f.TabControl1.SelectedTab.AttachedControl, NewTab)
     End Function
 
-    ' Runs a test; the settings folder is left as it was found.
-    Private Shared Sub WithSettingsFolder(test As Action)
-        Dim root As String = AppSettings.AddonBasePath
-        Dim existed As Boolean = Directory.Exists(root)
-        Dim files As New Dictionary(Of String, Byte())
-        Dim dirs As New List(Of String)
-        If existed Then
-            For Each f In Directory.GetFiles(root) : files(f) = File.ReadAllBytes(f) : Next
-            dirs.AddRange(Directory.GetDirectories(root))
-        End If
-        Try
-            test()
-        Finally
-            If Not existed Then
-                If Directory.Exists(root) Then Directory.Delete(root, True)
-            Else
-                For Each f In Directory.GetFiles(root)
-                    If Not files.ContainsKey(f) Then File.Delete(f)
-                Next
-                For Each d In Directory.GetDirectories(root)
-                    If Not dirs.Contains(d) Then Directory.Delete(d, True)
-                Next
-                For Each kv In files : File.WriteAllBytes(kv.Key, kv.Value) : Next
-            End If
-        End Try
-    End Sub
-
-    Private Shared Function Find(Of T As Control)(parent As Control, name As String) As T
-        Return CType(parent.Controls.Find(name, True)(0), T)
-    End Function
-
     ' Types text into the address bar; a key is released as it is on the keyboard.
     Private Shared Sub TypeInBar(nt As NewTab, text As String, key As Keys)
         Dim bar = Find(Of TextBox)(nt, "urlbar")
@@ -86,21 +50,6 @@ Public Class NewTabTests
         Do
             Application.DoEvents()
         Loop While sw.ElapsedMilliseconds < 200
-    End Sub
-
-    ' Once a visible form matching isIt shows, act answers it.
-    Private Shared Sub WhenShown(isIt As Func(Of Form, Boolean), act As Action(Of Form))
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each fo As Form In Application.OpenForms
-                                   If fo.Visible AndAlso isIt(fo) Then
-                                       t.Dispose()
-                                       act(fo)
-                                       Exit Sub
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
     End Sub
 
     Private Shared Function NotificationTexts(f As MainForm) As List(Of String)

@@ -9,65 +9,10 @@ Imports LanneVan
 <Collection("MelvaTra_Config")>
 Public Class TabWindowsTests
 
-    ' Starts the browser window as Program does, without command-line URLs, session or first-run wizard.
-    Private Shared Function StartBrowser() As MainForm
-        Directory.CreateDirectory(AppSettings.SettingsPath)
-        File.WriteAllText(AppSettings.SettingsPath & "general2.ini", "restore=False|firsttime=False")
-        Dim app = GetType(MainForm).Assembly.GetType("LanneVan.My.MyProject").GetProperty("Application", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        app.GetType().GetProperty("InternalCommandLine", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(app, New ReadOnlyCollection(Of String)(New String() {}))
-        Dim f As New MainForm
-        f.Show()
-        Return f
-    End Function
-
-    ' Runs a test; the settings folder is left as it was found.
-    Private Shared Sub WithSettingsFolder(test As Action)
-        Dim root As String = AppSettings.AddonBasePath
-        Dim existed As Boolean = Directory.Exists(root)
-        Dim files As New Dictionary(Of String, Byte())
-        Dim dirs As New List(Of String)
-        If existed Then
-            For Each f In Directory.GetFiles(root) : files(f) = File.ReadAllBytes(f) : Next
-            dirs.AddRange(Directory.GetDirectories(root))
-        End If
-        Try
-            test()
-        Finally
-            If Not existed Then
-                If Directory.Exists(root) Then Directory.Delete(root, True)
-            Else
-                For Each f In Directory.GetFiles(root)
-                    If Not files.ContainsKey(f) Then File.Delete(f)
-                Next
-                For Each d In Directory.GetDirectories(root)
-                    If Not dirs.Contains(d) Then Directory.Delete(d, True)
-                Next
-                For Each kv In files : File.WriteAllBytes(kv.Key, kv.Value) : Next
-            End If
-        End Try
-    End Sub
-
-    ' Once the modal form named formName shows, act answers it.
-    Private Shared Sub WhenShown(formName As String, act As Action(Of Form))
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               Dim f As Form = Application.OpenForms(formName)
-                               If f IsNot Nothing AndAlso f.Visible Then
-                                   t.Dispose()
-                                   act(f)
-                               End If
-                           End Sub
-        t.Start()
-    End Sub
-
-    Private Shared Function Find(Of T As Control)(parent As Control, name As String) As T
-        Return CType(parent.Controls.Find(name, True)(0), T)
-    End Function
-
     <Fact>
     Public Sub RecentlyClosedEntryReopensItsUrl()
         WithSettingsFolder(Sub()
-                               Dim f = StartBrowser()
+                               Dim f = StartWith()
                                Try
                                    Dim item As New RecentTabItem("News | Today|http://closed.test/page")
                                    Assert.Equal("News | Today", item.Text)
@@ -105,7 +50,7 @@ Public Class TabWindowsTests
     <Fact>
     Public Sub RemovingAPasswordSavesTheOthers()
         WithSettingsFolder(Sub()
-                               Dim f = StartBrowser()
+                               Dim f = StartWith()
                                AppSettings.Passwords.Clear()
                                AppSettings.Passwords.Add("keep.test|me|one")
                                AppSettings.Passwords.Add("gone.test|you|two")
@@ -115,7 +60,7 @@ Public Class TabWindowsTests
                                    Dim rows = Find(Of FlowLayoutPanel)(pm, "FlowLayoutPanel1").Controls.Cast(Of PasswordItem).ToList()
                                    Assert.Equal({"keep.test", "gone.test"}, rows.Select(Function(r) r.myhost))
                                    ' The row asks first; the test confirms.
-                                   WhenShown("MessageBox", Sub(box) Find(Of Button)(box, "OK_Button").PerformClick())
+                                   WhenShown(Function(fo) fo.Name = "MessageBox", Sub(box) Find(Of Button)(box, "OK_Button").PerformClick())
                                    Find(Of Button)(rows(1), "ExButton1").PerformClick()
                                    Assert.Equal({"keep.test"}, Find(Of FlowLayoutPanel)(pm, "FlowLayoutPanel1").Controls.Cast(Of PasswordItem).Select(Function(r) r.myhost))
                                    pm.Close()
@@ -130,10 +75,11 @@ Public Class TabWindowsTests
     <Fact>
     Public Sub SavePromptStoresWhatWasTypedAndCancelStoresNothing()
         WithSettingsFolder(Sub()
-                               Dim f = StartBrowser()
+                               Dim f = StartWith()
                                AppSettings.Passwords.Clear()
                                Try
                                    f.TabControl1.AddTab("http://login.test/", True)
+                                   WaitForTabs(f)
                                    Dim page = CType(f.TabControl1.SelectedTab.AttachedControl, NewTab)
                                    ' The key button shows once the page reports a password field.
                                    Find(Of Control)(page, "passwords").Visible = True
@@ -142,10 +88,10 @@ Public Class TabWindowsTests
                                                                                                           Find(Of TextBox)(dlg, "pword").Text = "secret"
                                                                                                           Find(Of Button)(dlg, button).PerformClick()
                                                                                                       End Sub)
-                                   WhenShown("PasswordInput", typeAndPress("Cancel_Button"))
+                                   WhenShown(Function(fo) fo.Name = "PasswordInput", typeAndPress("Cancel_Button"))
                                    page.SavePassword()
                                    Assert.Empty(AppSettings.Passwords)
-                                   WhenShown("PasswordInput", typeAndPress("OK_Button"))
+                                   WhenShown(Function(fo) fo.Name = "PasswordInput", typeAndPress("OK_Button"))
                                    page.SavePassword()
                                    Assert.Equal({"login.test|me|secret"}, AppSettings.Passwords.Cast(Of String))
                                Finally
