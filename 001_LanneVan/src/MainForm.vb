@@ -184,6 +184,16 @@ Public Class MainForm
     ''' AddTheme's preview mapping; "default" or a folder without color.abtxt gives the defaults.
     ''' </summary>
     Public Sub GetThemes()
+        ' The default theme is a folder like the others, so the Themes window lists and shows it.
+        Dim defaultFolder As String = AppSettings.AddonBasePath & "\themes\default"
+        If Not File.Exists(defaultFolder & "\image.jpg") Then
+            Directory.CreateDirectory(defaultFolder)
+            File.WriteAllText(defaultFolder & "\color.abtxt", ColorTranslator.ToHtml(Color.DodgerBlue))
+            File.WriteAllText(defaultFolder & "\type.abtxt", "Light")
+            Using fs As New FileStream(defaultFolder & "\image.jpg", FileMode.Create)
+                My.Resources.melvatrabg.Save(fs, Imaging.ImageFormat.Jpeg)
+            End Using
+        End If
         Dim folder As String = AppSettings.AddonBasePath & "\themes\" & AppSettings.ThemePath
         Dim bg As Image = My.Resources.melvatrabg
         If AppSettings.ThemePath <> "default" AndAlso File.Exists(folder & "\color.abtxt") Then
@@ -208,7 +218,9 @@ Public Class MainForm
         BackgroundImage = If(AppSettings.UseThemeBackgroundImage, bg, Nothing)
         ' The new tab page shows the theme image as its background.
         Try
-            bg.Save(Application.StartupPath & "\newtab\images\melvatrabg.jpg", Imaging.ImageFormat.Jpeg)
+            Using fs As New FileStream(Application.StartupPath & "\newtab\images\melvatrabg.jpg", FileMode.Create)
+                bg.Save(fs, Imaging.ImageFormat.Jpeg)
+            End Using
         Catch ex As Exception
         End Try
     End Sub
